@@ -104,7 +104,9 @@ Public Class Form1
                                 Bt_DFUmode.Enabled = False
                                 Bt_Upload_API.Enabled = False
                                 AbilitaDFUMode()
-                                InviaFirmware()
+                                If InviaFirmwareAPI() Then
+                                    InviaFirmware()
+                                End If
                             Else
                                 Bt_SelectFile.Enabled = True
                                 Bt_DFUmode.Enabled = True

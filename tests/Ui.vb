@@ -56,7 +56,8 @@ Module Ui
 
     ''' <summary>
     ''' Answers the dialogs that open next, one step each: the text of the button to click, or an
-    ''' action that fills the dialog and closes it. Returns what each dialog showed.
+    ''' action that fills the dialog and closes it; a dialog without that button is closed.
+    ''' Returns what each dialog showed.
     ''' </summary>
     Public Function Answer(ByVal ParamArray steps As Object()) As List(Of String)
         Dim said As New List(Of String)
@@ -75,7 +76,8 @@ Module Ui
                                    said.Add(Describe(dialog))
                                    Dim answerNow As Object = pending.Dequeue()
                                    If TypeOf answerNow Is String Then
-                                       FindButton(dialog, answerNow).PerformClick()
+                                       Dim button As Button = FindButton(dialog, answerNow)
+                                       If button Is Nothing Then dialog.Close() Else button.PerformClick()
                                    Else
                                        CType(answerNow, [Delegate]).DynamicInvoke(dialog)
                                    End If
@@ -124,7 +126,7 @@ Module Ui
     End Function
 
     Public Sub StopDevice(ByVal socat As Process, ByVal port As String)
-        socat.Kill()
+        If Not socat.HasExited Then socat.Kill()
         socat.WaitForExit()
         IO.File.Delete(port)
     End Sub
