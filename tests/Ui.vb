@@ -125,6 +125,27 @@ Module Ui
         Return socat
     End Function
 
+    ''' <summary>
+    ''' Writes data as an Intel HEX file for the flash at 0x08000000, in 16-byte records; broken
+    ''' spoils the checksum of the last data record.
+    ''' </summary>
+    Public Sub WriteHex(ByVal file As String, ByVal data As Byte(), Optional ByVal broken As Boolean = False)
+        Dim lines As New List(Of String) From {HexRecord(0, 4, {&H8, &H0})}
+        For offset As Integer = 0 To data.Length - 1 Step 16
+            lines.Add(HexRecord(offset, 0, data.Skip(offset).Take(16).ToArray()))
+        Next
+        If broken Then lines(lines.Count - 1) = lines(lines.Count - 1).Substring(0, lines(lines.Count - 1).Length - 2) & "00"
+        lines.Add(HexRecord(0, 1, {}))
+        IO.File.WriteAllLines(file, lines)
+    End Sub
+
+    Private Function HexRecord(ByVal address As Integer, ByVal type As Integer, ByVal data As Byte()) As String
+        Dim bytes As New List(Of Byte) From {CByte(data.Length), CByte(address >> 8), CByte(address And &HFF), CByte(type)}
+        bytes.AddRange(data)
+        bytes.Add(CByte((256 - bytes.Sum(Function(b) CInt(b)) Mod 256) Mod 256))
+        Return ":" & String.Concat(bytes.Select(Function(b) b.ToString("X2")))
+    End Function
+
     Public Sub StopDevice(ByVal socat As Process, ByVal port As String)
         If Not socat.HasExited Then socat.Kill()
         socat.WaitForExit()
