@@ -24,8 +24,12 @@ Module FirmwareServer
                 Next
                 body = Encoding.UTF8.GetBytes(names.ToString())
                 context.Response.ContentType = "text/plain; charset=utf-8"
-            ElseIf Not name.Contains("/") AndAlso File.Exists(Path.Combine(folder, name)) Then
-                body = File.ReadAllBytes(Path.Combine(folder, name))
+            ElseIf Not name.Contains("/") Then
+                Try
+                    body = File.ReadAllBytes(Path.Combine(folder, name))
+                Catch ex As IOException
+                    context.Response.StatusCode = 404
+                End Try
             Else
                 context.Response.StatusCode = 404
             End If
