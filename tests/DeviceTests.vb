@@ -3,66 +3,49 @@ Imports SW_DFU_Update
 
 Public Class DeviceTests
 
-    Const PORT As String = "/dev/ttyUSB6"
-
     <Fact>
     Public Sub ConnectReadsTheDeviceOnTheChosenPortAndClosesWithoutIt()
         FirstStart()
         SP_PortCom = PORT
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    form.Bt_Connect.PerformClick()
-                    Assert.StartsWith(PORT & vbCrLf & "Device: ""Stand-in""" & vbCrLf & "Type: ""PRO""", form.Tb_GetInfo.Text)
-                    Assert.Equal(PORT & " OPEN", form.TSS_COM.Text)
-                    Assert.Equal(Color.Green, form.TSS_COM.BackColor)
-                    StopDevice(socat, PORT)
-                    form.Bt_Connect.PerformClick()
-                    Assert.EndsWith("CLOSE", form.TSS_COM.Text)
-                    Assert.Equal(Color.Red, form.TSS_COM.BackColor)
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      form.Bt_Connect.PerformClick()
+                                      Assert.StartsWith(PORT & vbCrLf & "Device: ""Stand-in""" & vbCrLf & "Type: ""PRO""", form.Tb_GetInfo.Text)
+                                      Assert.Equal(PORT & " OPEN", form.TSS_COM.Text)
+                                      Assert.Equal(Color.Green, form.TSS_COM.BackColor)
+                                      StopDevice()
+                                      form.Bt_Connect.PerformClick()
+                                      Assert.EndsWith("CLOSE", form.TSS_COM.Text)
+                                      Assert.Equal(Color.Red, form.TSS_COM.BackColor)
+                                  End Sub)
     End Sub
 
     <Fact>
     Public Sub AutomaticSearchFindsTheDevicesPort()
         FirstStart()
         fg_autoconnect = True
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    form.Bt_Connect.PerformClick()
-                    Assert.Equal(PORT & " OPEN", form.TSS_COM.Text)
-                    Assert.Contains("Version: v1.0.0.0", form.Tb_GetInfo.Text)
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      form.Bt_Connect.PerformClick()
+                                      Assert.Equal(PORT & " OPEN", form.TSS_COM.Text)
+                                      Assert.Contains("Version: v1.0.0.0", form.Tb_GetInfo.Text)
+                                  End Sub)
     End Sub
 
     <Fact>
     Public Sub DfuModeAuthenticatesAndPutsTheDeviceInDfuModeAfterAConnect()
         FirstStart()
         SP_PortCom = PORT
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    Dim said As List(Of String) = Answer("OK")
-                    form.Bt_DFUmode.PerformClick()
-                    Assert.Contains("Serial Port Not Open", said(0))
-                    form.Bt_Connect.PerformClick()
-                    said = Answer("WAIT")
-                    form.Bt_DFUmode.PerformClick()
-                    Assert.Contains("Please press button on", said(0))
-                    Assert.EndsWith("FactoryAuthentification: OK" & vbCrLf, form.Tb_GetInfo.Text)
-                    Assert.Equal("Bootloader", form.TSS_COM.Text)
-                    Assert.True(File.Exists(Path.Combine(DfuDir, "dfu")))
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      Dim said As List(Of String) = Answer("OK")
+                                      form.Bt_DFUmode.PerformClick()
+                                      Assert.Contains("Serial Port Not Open", said(0))
+                                      form.Bt_Connect.PerformClick()
+                                      said = Answer("WAIT")
+                                      form.Bt_DFUmode.PerformClick()
+                                      Assert.Contains("Please press button on", said(0))
+                                      Assert.EndsWith("FactoryAuthentification: OK" & vbCrLf, form.Tb_GetInfo.Text)
+                                      Assert.Equal("Bootloader", form.TSS_COM.Text)
+                                      Assert.True(File.Exists(Path.Combine(DfuDir, "dfu")))
+                                  End Sub)
     End Sub
 
     <Fact>
@@ -79,16 +62,11 @@ Public Class DeviceTests
             Else
                 File.WriteAllText(Path.Combine(DirectoryFirmware, "PRO_firmware_files.txt"), "BASE;v2.0.0.0" & vbCrLf & "PRO;v1.0.0.0")
             End If
-            Dim socat As Process = StartDevice(PORT, "PRO", If(version = "no list", "v1.0.0.0", version))
-            Try
-                Run(Sub(form)
-                        offers(version) = Answer(If(version = "v1.1.0.0", "OK", "No"))
-                        form.Bt_Connect.PerformClick()
-                        If version = "v1.0.0.0" Then Assert.Equal(hex, form.Tb_SelectedFile.Text)
-                    End Sub)
-            Finally
-                StopDevice(socat, PORT)
-            End Try
+            RunWithDevice(If(version = "no list", "v1.0.0.0", version), Sub(form)
+                                                                            offers(version) = Answer(If(version = "v1.1.0.0", "OK", "No"))
+                                                                            form.Bt_Connect.PerformClick()
+                                                                            If version = "v1.0.0.0" Then Assert.Equal(hex, form.Tb_SelectedFile.Text)
+                                                                        End Sub)
         Next
         Assert.Contains("Current FW version: V1.0.0.0" & vbLf & "Version available: V1.1.0.0", offers("v1.0.0.0")(0).Replace(vbCr, ""))
         Assert.Contains("The device is up-to-date", offers("v1.1.0.0")(0))

@@ -16,34 +16,28 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub SettingsMadeInTheMenusSurviveARestart()
-        Dim port As String = "/dev/ttyUSB5"
         FirstStart()
-        Dim socat As Process = StartDevice(port, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    Dim listed As Boolean = False
-                    Answer(Sub(dialog)
-                               Dim serial As FormImpostaConnessioneSeriale = dialog
-                               listed = serial.Cb_PortName.Items.Contains(port)
-                               serial.Cb_PortName.Text = port
-                               serial.Chb_AutoSearch.Checked = True
-                               serial.Bt_Apply.PerformClick()
-                           End Sub)
-                    form.TSM_SerialConnectionSetup.PerformClick()
-                    Assert.True(listed)
-                    form.TSM_RunAsAdim.Checked = True
-                    form.TSM_AutoUpload.Checked = True
-                    Assert.False(form.Bt_Upload_API.Visible)
-                End Sub)
-        Finally
-            StopDevice(socat, port)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      Dim listed As Boolean = False
+                                      Answer(Sub(dialog)
+                                                 Dim serial As FormImpostaConnessioneSeriale = dialog
+                                                 listed = serial.Cb_PortName.Items.Contains(PORT)
+                                                 serial.Cb_PortName.Text = PORT
+                                                 serial.Chb_AutoSearch.Checked = True
+                                                 serial.Bt_Apply.PerformClick()
+                                             End Sub)
+                                      form.TSM_SerialConnectionSetup.PerformClick()
+                                      Assert.True(listed)
+                                      form.TSM_RunAsAdim.Checked = True
+                                      form.TSM_AutoUpload.Checked = True
+                                      Assert.False(form.Bt_Upload_API.Visible)
+                                  End Sub)
         SP_PortCom = "COM1"
         fg_autoconnect = False
         fg_runas = False
         fg_autoupload = False
         Run(Sub(form)
-                Assert.Equal(port & " CLOSE", form.TSS_COM.Text)
+                Assert.Equal(PORT & " CLOSE", form.TSS_COM.Text)
                 Assert.True(fg_autoconnect)
                 Assert.Equal("Run as Administrator: ENABLED", form.TSM_RunAsAdim.Text)
                 Assert.Equal("Automatic mode: ENABLED", form.TSM_AutoUpload.Text)

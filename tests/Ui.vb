@@ -12,6 +12,8 @@ Module Ui
     Public ReadOnly DfuDir As String = Environment.GetEnvironmentVariable("DFU_DEVICE_DIR")
     Public ReadOnly ProgramDir As String = AppDomain.CurrentDomain.BaseDirectory
     Public Const GUID As String = "{6B29FC40-CA47-1067-B31D-00DD010662DA}"
+    Public Const PORT As String = "/dev/ttyUSB6"
+    Private socat As Process
 
     ''' <summary>
     ''' Empty per-user folders, default parameters and a device out of DFU mode, as on a first start.
@@ -111,19 +113,30 @@ Module Ui
     End Function
 
     ''' <summary>
-    ''' Joins the stand-in device to a pseudo-terminal linked at port; returns socat's process.
+    ''' Joins the stand-in device, a PRO of that version, to a pseudo-terminal linked at PORT, runs
+    ''' body with the main form (body may stop the device itself), then stops the device.
     ''' </summary>
-    Public Function StartDevice(ByVal port As String, ByVal type As String, ByVal version As String) As Process
+    Public Sub RunWithDevice(ByVal version As String, ByVal body As Action(Of Form1))
         Dim device As String = Path.GetFullPath(Path.Combine(ProgramDir, "..", "..", "..", "..", "stubs", "bin", "Device.exe"))
-        IO.File.Delete(port)
-        Dim socat As Process = Process.Start(New ProcessStartInfo("socat", String.Format("PTY,link={0},rawer ""EXEC:mono {1} {2} {3} {4}""", port, device, type, version, GUID)) With {.UseShellExecute = False})
+        IO.File.Delete(PORT)
+        socat = Process.Start(New ProcessStartInfo("socat", String.Format("PTY,link={0},rawer ""EXEC:mono {1} PRO {2} {3}""", PORT, device, version, GUID)) With {.UseShellExecute = False})
         Dim waited As Integer = 0
-        While Not IO.File.Exists(port) AndAlso waited < 10000
+        While Not IO.File.Exists(PORT) AndAlso waited < 10000
             Thread.Sleep(100)
             waited += 100
         End While
-        Return socat
-    End Function
+        Try
+            Run(body)
+        Finally
+            StopDevice()
+        End Try
+    End Sub
+
+    Public Sub StopDevice()
+        If Not socat.HasExited Then socat.Kill()
+        socat.WaitForExit()
+        IO.File.Delete(PORT)
+    End Sub
 
     ''' <summary>
     ''' Writes data as an Intel HEX file for the flash at 0x08000000, in 16-byte records; broken
@@ -145,11 +158,5 @@ Module Ui
         bytes.Add(CByte((256 - bytes.Sum(Function(b) CInt(b)) Mod 256) Mod 256))
         Return ":" & String.Concat(bytes.Select(Function(b) b.ToString("X2")))
     End Function
-
-    Public Sub StopDevice(ByVal socat As Process, ByVal port As String)
-        If Not socat.HasExited Then socat.Kill()
-        socat.WaitForExit()
-        IO.File.Delete(port)
-    End Sub
 
 End Module

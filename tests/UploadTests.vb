@@ -2,7 +2,6 @@ Imports SW_DFU_Update
 
 Public Class UploadTests
 
-    Const PORT As String = "/dev/ttyUSB6"
     ReadOnly Firmware As Byte() = Enumerable.Range(0, 40).Select(Function(i) CByte(i * 37 Mod 256)).ToArray()
 
     Private Function Flash() As Byte()
@@ -15,22 +14,17 @@ Public Class UploadTests
         SP_PortCom = PORT
         Dim hex As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".hex")
         WriteHex(hex, Firmware)
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    form.Bt_Connect.PerformClick()
-                    Answer("WAIT")
-                    form.Bt_DFUmode.PerformClick()
-                    form.filePath = hex
-                    Dim said As List(Of String) = Answer("OK", "Exit")
-                    form.Bt_Upload_API.PerformClick()
-                    Assert.Contains("Upload completed", said(0))
-                    Assert.Contains("To complete the upload follow these steps", said(1))
-                    Assert.False(form.Visible)
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      form.Bt_Connect.PerformClick()
+                                      Answer("WAIT")
+                                      form.Bt_DFUmode.PerformClick()
+                                      form.filePath = hex
+                                      Dim said As List(Of String) = Answer("OK", "Exit")
+                                      form.Bt_Upload_API.PerformClick()
+                                      Assert.Contains("Upload completed", said(0))
+                                      Assert.Contains("To complete the upload follow these steps", said(1))
+                                      Assert.False(form.Visible)
+                                  End Sub)
         Assert.Equal(Firmware, Flash())
         Assert.False(File.Exists(Path.Combine(DfuDir, "dfu")))
     End Sub
@@ -42,17 +36,12 @@ Public Class UploadTests
         Directory.CreateDirectory(DirectoryFirmware)
         File.WriteAllText(Path.Combine(DirectoryFirmware, "PRO_firmware_files.txt"), "PRO;v1.0.0.0")
         WriteHex(Path.Combine(DirectoryFirmware, "PRO (v1.1.0.0).hex"), Firmware)
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    Dim said As List(Of String) = Answer("Yes", "WAIT", "OK", "Exit")
-                    form.Bt_Connect.PerformClick()
-                    Assert.Contains("Upload completed", said(2))
-                    Assert.Equal(4, said.Count)
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      Dim said As List(Of String) = Answer("Yes", "WAIT", "OK", "Exit")
+                                      form.Bt_Connect.PerformClick()
+                                      Assert.Contains("Upload completed", said(2))
+                                      Assert.Equal(4, said.Count)
+                                  End Sub)
         Assert.Equal(Firmware, Flash())
     End Sub
 
@@ -62,29 +51,24 @@ Public Class UploadTests
         SP_PortCom = PORT
         Dim hex As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".hex")
         WriteHex(hex, Firmware, broken:=True)
-        Dim socat As Process = StartDevice(PORT, "PRO", "v1.0.0.0")
-        Try
-            Run(Sub(form)
-                    Dim said As List(Of String) = Answer("OK")
-                    form.Bt_Upload_API.PerformClick()
-                    Assert.Contains("Please select a file first", said(0))
+        RunWithDevice("v1.0.0.0", Sub(form)
+                                      Dim said As List(Of String) = Answer("OK")
+                                      form.Bt_Upload_API.PerformClick()
+                                      Assert.Contains("Please select a file first", said(0))
 
-                    form.filePath = hex
-                    said = Answer("OK", "OK")
-                    form.Bt_Upload_API.PerformClick()
-                    Assert.True(form.Bt_Upload_API.Enabled)
+                                      form.filePath = hex
+                                      said = Answer("OK", "OK")
+                                      form.Bt_Upload_API.PerformClick()
+                                      Assert.True(form.Bt_Upload_API.Enabled)
 
-                    form.Bt_Connect.PerformClick()
-                    Answer("WAIT")
-                    form.Bt_DFUmode.PerformClick()
-                    said = Answer("OK", "OK")
-                    form.Bt_Upload_API.PerformClick()
-                    Assert.True(form.Bt_Upload_API.Enabled)
-                    Assert.Empty(said)
-                End Sub)
-        Finally
-            StopDevice(socat, PORT)
-        End Try
+                                      form.Bt_Connect.PerformClick()
+                                      Answer("WAIT")
+                                      form.Bt_DFUmode.PerformClick()
+                                      said = Answer("OK", "OK")
+                                      form.Bt_Upload_API.PerformClick()
+                                      Assert.True(form.Bt_Upload_API.Enabled)
+                                      Assert.Empty(said)
+                                  End Sub)
         Assert.False(File.Exists(Path.Combine(DfuDir, "flash.bin")))
     End Sub
 
