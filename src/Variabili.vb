@@ -45,9 +45,10 @@ Module Variabili
     Public colorForecolorYellow As Color = Color.Black
 
     'Cartelle: parametri, download e firmware nella cartella dati dell'utente, programmatore accanto all'exe
-    Public DirectoryIni As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), NOME_DELTALOG, "Ini")
-    Public DirectoryDownload As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), NOME_DELTALOG, "Download")
-    Public DirectoryFirmware As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), NOME_DELTALOG, "Firmware")
+    Private ReadOnly DirectoryUtente As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), NOME_DELTALOG)
+    Public DirectoryIni As String = Path.Combine(DirectoryUtente, "Ini")
+    Public DirectoryDownload As String = Path.Combine(DirectoryUtente, "Download")
+    Public DirectoryFirmware As String = Path.Combine(DirectoryUtente, "Firmware")
     Public directory_Path As String = Path.Combine(My.Application.Info.DirectoryPath, "DFU")
 
     Const FILE_PARAMETRI As String = "Parameters.ini"
@@ -101,7 +102,6 @@ Module Variabili
     End Sub
 
     Public Sub SaveParameters()
-        Directory.CreateDirectory(DirectoryIni)
         File.WriteAllLines(Path.Combine(DirectoryIni, FILE_PARAMETRI), {
             "Language=" & Language,
             "SP_PortCom=" & SP_PortCom,
