@@ -4,6 +4,7 @@
 ' Usage: Device.exe <type> <version vA.B.C.D> <GUID {...}>
 ' The device's state (dfu: present while in DFU mode) lives in the folder named by the
 ' environment variable DFU_DEVICE_DIR, which the programmer stand-ins share.
+' As on a serial line, a line reaches the other side a piece at a time: each goes out in two.
 Imports System.IO
 
 Module Device
@@ -23,25 +24,33 @@ Module Device
             Dim command As String() = line.Split(New Char() {":"c}, 2)
             Select Case command(0).Trim
                 Case "GetDeviceInformation"
-                    Console.WriteLine("Device: ""Stand-in""")
-                    Console.WriteLine("Type: """ & type & """")
-                    Console.WriteLine("S/N: 000001")
-                    Console.WriteLine("Version: " & version)
-                    Console.WriteLine("From: 2024-01-01")
-                    Console.WriteLine("Manufacturer1: Stand-in")
-                    Console.WriteLine("Manufacturer2: Stand-in")
-                    Console.WriteLine("GUID: " & guid)
-                    Console.WriteLine("""Operating System"": none")
-                    Console.WriteLine("""File System"": none")
-                    Console.WriteLine("""USB System"": DFU")
-                    Console.WriteLine("""C++ Compiler"": none")
+                    Send("Device: ""Stand-in""")
+                    Send("Type: """ & type & """")
+                    Send("S/N: 000001")
+                    Send("Version: " & version)
+                    Send("From: 2024-01-01")
+                    Send("Manufacturer1: Stand-in")
+                    Send("Manufacturer2: Stand-in")
+                    Send("GUID: " & guid)
+                    Send("""Operating System"": none")
+                    Send("""File System"": none")
+                    Send("""USB System"": DFU")
+                    Send("""C++ Compiler"": none")
                 Case "FactoryAuthentification"
                     authenticated = command.Length = 2 AndAlso command(1).Trim <> ""
-                    Console.WriteLine("FactoryAuthentification: " & If(authenticated, "OK", "ERROR"))
+                    Send("FactoryAuthentification: " & If(authenticated, "OK", "ERROR"))
                 Case "UpdateFirmware"
                     If authenticated Then File.WriteAllText(dfuFile, "")
             End Select
         Loop
+    End Sub
+
+    Sub Send(ByVal line As String)
+        Console.Write(line.Substring(0, line.Length \ 2))
+        Console.Out.Flush()
+        Threading.Thread.Sleep(20)
+        Console.WriteLine(line.Substring(line.Length \ 2))
+        Console.Out.Flush()
     End Sub
 
 End Module
