@@ -856,6 +856,7 @@ Public Class Form1
         Dim linesRead As Integer = 0
         receivedLines = New List(Of String)
         Dim startTime As DateTime = DateTime.Now
+        Dim readline As String = ""
 
         While linesRead < linesToRead
             ' Verifica se il tempo è scaduto
@@ -865,7 +866,6 @@ Public Class Form1
 
             ' Controlla se ci sono dati disponibili
             If ProLine_Interface.BytesToRead > 0 Then
-                Dim readline As String = ""
                 While ProLine_Interface.BytesToRead > 0
 
                     Dim ch As Char = Convert.ToChar(ProLine_Interface.ReadChar)
