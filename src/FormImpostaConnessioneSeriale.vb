@@ -145,12 +145,15 @@ Public Class FormImpostaConnessioneSeriale
     End Sub
 
     ''' <summary>
-    ''' Rescans on each click so ports attached after the dialog opened are listed.
+    ''' Rescans on each click so ports attached after the dialog opened are listed; the port
+    ''' chosen stays chosen.
     ''' </summary>
     Private Sub ComboBoxPorta_Click(sender As Object, e As EventArgs) Handles Cb_PortName.Click
 
 
+        Dim selected As String = Cb_PortName.Text
         Call GetSerialPortName()
+        Cb_PortName.Text = selected
 
     End Sub
 

@@ -23,6 +23,8 @@ Public Class MainWindowTests
                                                  Dim serial As FormImpostaConnessioneSeriale = dialog
                                                  listed = serial.Cb_PortName.Items.Contains(PORT)
                                                  serial.Cb_PortName.Text = PORT
+                                                 ' the list opened again and closed with no new choice
+                                                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(serial.Cb_PortName, {EventArgs.Empty})
                                                  serial.Chb_AutoSearch.Checked = True
                                                  serial.Bt_Apply.PerformClick()
                                              End Sub)
