@@ -1139,6 +1139,8 @@ Public Class Form1
             Dim sourceZipPath As String = Path.Combine(Variabili.DirectoryDownload, latestFile)
             Dim destinationFolder As String = Variabili.DirectoryFirmware
 
+            'Verifico che il file .zip si possa leggere prima di cancellare la cartella firmware
+            ZipFile.OpenRead(sourceZipPath).Dispose()
             'Cancello il contenuto della cartella firware
             Dim f() As String
             f = System.IO.Directory.GetFiles(Variabili.DirectoryFirmware)
@@ -1180,9 +1182,15 @@ Public Class Form1
         End If
         If localFIle = "" Then localFIle = "firmware_000101000000.zip"
         'file Server HTTPS
-        Dim webClient As New System.Net.WebClient
-
-        Dim result2 As String = webClient.DownloadString(Variabili.URL_HTTPS)
+        Dim result2 As String
+        Try
+            Using webClient As New System.Net.WebClient
+                result2 = webClient.DownloadString(Variabili.URL_HTTPS)
+            End Using
+        Catch
+            MessageBox.Show(StringaTesto(94), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error) 'errore nel download della lista dei file
+            Return
+        End Try
         Dim lines As String() = result2.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
         Dim FIleList As List(Of String)
         FIleList = New List(Of String)
@@ -1207,6 +1215,8 @@ Public Class Form1
                     Cursor.Current = Cursors.Default
                     If AggiornoFirmwareDirectoryLocale() = True Then
                         MessageBox.Show(StringaTesto(93), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Information) 'scrivo file scaricato correttamente
+                    Else
+                        MessageBox.Show(StringaTesto(94), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error) 'file .zip non leggibile
                     End If
                 Else
                     Cursor.Current = Cursors.Default

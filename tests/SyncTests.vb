@@ -44,8 +44,21 @@ Public Class SyncTests
                     form.TSM_Sync.PerformClick()
                     Assert.Contains("The firmware folder is already updated", said(1))
 
+                    ' a newer zip that cannot be read leaves the firmware folder as it was
+                    File.WriteAllText(Path.Combine(served, "firmware_260101000000.zip"), "not a zip")
+                    said = Answer("Yes", "OK")
+                    form.TSM_Sync.PerformClick()
+                    Assert.Contains("Error during download", said(1))
+                    Assert.Equal({"PRO (v1.1.0.0).hex"}, Directory.GetFiles(DirectoryFirmware).Select(AddressOf Path.GetFileName))
+
                     ' listed by the server, but no file behind the name
-                    Process.Start("ln", String.Format("-s missing ""{0}""", Path.Combine(served, "firmware_260101000000.zip"))).WaitForExit()
+                    Process.Start("ln", String.Format("-s missing ""{0}""", Path.Combine(served, "firmware_270101000000.zip"))).WaitForExit()
+                    said = Answer("Yes", "OK")
+                    form.TSM_Sync.PerformClick()
+                    Assert.Contains("Error during download", said(1))
+
+                    ' no server at the address
+                    URL_HTTPS = "http://127.0.0.1:18081/"
                     said = Answer("Yes", "OK")
                     form.TSM_Sync.PerformClick()
                     Assert.Contains("Error during download", said(1))
