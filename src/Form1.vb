@@ -77,6 +77,10 @@ Public Class Form1
                     SetStatusCOM(portName & " SEARCH")
                     Me.Refresh()
                 Catch ex As Exception
+                    If portFound <> "" Then
+                        MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit For
+                    End If
                 End Try
             Next
         Else
@@ -127,6 +131,9 @@ Public Class Form1
             End Try
         End If
         If portFound = "" Then
+            If ProLine_Interface.IsOpen Then
+                ProLine_Interface.Close()
+            End If
             SetStatusCOM(portFound & " CLOSE")
             result = False
         Else
