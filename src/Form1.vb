@@ -576,6 +576,7 @@ Public Class Form1
                 SetStatusCOM("Bootloader")
             End If
         Catch
+            Return False
         End Try
         FormWait.ShowDialog()
         Me.TopMost = True
@@ -625,9 +626,11 @@ Public Class Form1
                 Else
                     Console.WriteLine($"Errore sconosciuto: Codice {result}")
                 End If
+                If result <> 0 Then Return False
 
             Catch ex As Exception
                 Console.WriteLine($"Eccezione: {ex.Message}")
+                Return False
             Finally
                 ' Libera la memoria allocata
                 If usbIndexPtr <> IntPtr.Zero Then
@@ -637,14 +640,14 @@ Public Class Form1
 
             'donload firmware
             Dim statusCode As Integer = CubeProgrammerAPI.downloadFile(filePath, &H8000000UI, 0, 1, "")
-            If statusCode <> 0 Then
-                Return False
-            End If
             ' Disconnnect
             CubeProgrammerAPI.disconnect()
 
             ' Delete Interface List
             CubeProgrammerAPI.deleteInterfaceList()
+            If statusCode <> 0 Then
+                Return False
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
@@ -665,8 +668,9 @@ Public Class Form1
             If (fg_runas) Then
                 startInfo.Verb = "runas"
             End If
-            Dim proc As Process = Process.Start(startInfo)
-            proc.WaitForExit()
+            Using proc As Process = Process.Start(startInfo)
+                proc.WaitForExit()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False

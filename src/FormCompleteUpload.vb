@@ -60,9 +60,10 @@ Public Class FormCompleteUpload
             If fg_runas Then
                 myProcessStartInfo.Verb = "runas"
             End If
-            Dim myProcess As Process = Process.Start(myProcessStartInfo)
-            ' This blocks the UI thread until the command-line tool exits.
-            myProcess.WaitForExit()
+            Using myProcess As Process = Process.Start(myProcessStartInfo)
+                ' This blocks the UI thread until the command-line tool exits.
+                myProcess.WaitForExit()
+            End Using
         Catch ex As Exception
             ' Failures are shown to the user and the form stays open. This includes the user
             ' declining elevation.
