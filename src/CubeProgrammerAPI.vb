@@ -27,7 +27,7 @@ Public Class CubeProgrammerAPI
 
     '''' DFU OPERATION
     <DllImport("\DFU\api\lib\CubeProgrammer_API.dll", EntryPoint:="getDfuDeviceList", CallingConvention:=CallingConvention.Cdecl)>
-    Public Shared Function getDfuDeviceList(ByRef dfuList As IntPtr, ByVal vid As UInt16, ByVal pid As UInt16) As Integer
+    Public Shared Function getDfuDeviceList(ByRef dfuList As IntPtr, ByVal pid As UInt16, ByVal vid As UInt16) As Integer
     End Function
 
     ''' <summary>

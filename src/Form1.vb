@@ -598,12 +598,12 @@ Public Class Form1
 
             ' Ottieni le informazioni sulla periferica USB DFU
             Dim deviceListPtr As IntPtr = IntPtr.Zero
-            Dim vid As UInt16 = &HDF11 ' Esempio di VID
-            Dim pid As UInt16 = &H483 ' Esempio di PID
+            Dim pid As UInt16 = &HDF11 ' PID del bootloader DFU
+            Dim vid As UInt16 = &H483 ' VID di STMicroelectronics
             Dim stm32USB_NUM As Integer
             Dim USBdevice As CubeProgrammerAPI.dfuDeviceInfo
 
-            stm32USB_NUM = CubeProgrammerAPI.getDfuDeviceList(deviceListPtr, vid, pid)
+            stm32USB_NUM = CubeProgrammerAPI.getDfuDeviceList(deviceListPtr, pid, vid)
             If stm32USB_NUM = 0 Then
                 Console.WriteLine("No USB DFU available")
                 Return False

@@ -40,10 +40,10 @@ void setLoadersPath(const char *path)
     snprintf(loadersPath, sizeof loadersPath, "%s", path ? path : "");
 }
 
-int getDfuDeviceList(dfuDeviceInfo **dfuList, uint16_t vid, uint16_t pid)
+int getDfuDeviceList(dfuDeviceInfo **dfuList, uint16_t pid, uint16_t vid)
 {
-    (void)vid;
     (void)pid;
+    (void)vid;
     memset(devices, 0, sizeof devices);
     *dfuList = devices;
     if (!inDfuMode())
