@@ -610,7 +610,7 @@ Public Class Form1
             End If
 
             ' access to first usb
-            USBdevice = Marshal.PtrToStructure(Of CubeProgrammerAPI.dfuDeviceInfo)(IntPtr.Add(deviceListPtr, 0 * Marshal.SizeOf(Of CubeProgrammerAPI.dfuDeviceInfo)))
+            USBdevice = Marshal.PtrToStructure(Of CubeProgrammerAPI.dfuDeviceInfo)(deviceListPtr)
             Console.WriteLine($"USB Index: {USBdevice.usbIndex}")
             ' Converte usbIndex in un puntatore a stringa nativa
             Dim usbIndexPtr As IntPtr = Marshal.StringToHGlobalAnsi(USBdevice.usbIndex)
