@@ -5,7 +5,7 @@ Imports System.IO.Ports
 ''' </summary>
 Public Class FormImpostaConnessioneSeriale
     Dim fg_load As Boolean = True
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Bt_Exit.Click
+    Private Sub Bt_Exit_Click(sender As Object, e As EventArgs) Handles Bt_Exit.Click
         Me.Close()
     End Sub
     Private Sub Setup_Icons()
@@ -107,32 +107,26 @@ Public Class FormImpostaConnessioneSeriale
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Bt_Apply.Click
-        Dim ss, bb, pp, nn As String
-        Dim port_settings As String
+    Private Sub Bt_Apply_Click(sender As Object, e As EventArgs) Handles Bt_Apply.Click
+        Dim portName, baudRate As String
 
 
-        ss = Cb_PortName.Text.Trim
+        portName = Cb_PortName.Text.Trim
 
         ' With no port selected (e.g. none found), COM1 is used.
-        If ss = "" Then ss = "COM1"
-        pp = ss
+        If portName = "" Then portName = "COM1"
 
-        bb = Cb_Baudrate.Text.Trim.Replace("(USB)", "").Trim
+        baudRate = Cb_Baudrate.Text.Trim.Replace("(USB)", "").Trim
 
         ' An empty baud rate falls back to 115200.
-        If bb = "" Then bb = "115200"
-
-        nn = bb
-
-        port_settings = pp + ";" + nn + ";" + "8" + ";" + "N" + ";" + "2" + ";" + "None"
+        If baudRate = "" Then baudRate = "115200"
 
         fg_autoconnect = Chb_AutoSearch.Checked
 
         ' Globals are set before passing them to the main window and before SaveParameters, which
         ' both read them.
-        SP_PortCom = pp
-        SP_BaudRate = nn
+        SP_PortCom = portName
+        SP_BaudRate = baudRate
         SP_DataBits = "8"
         SP_Parity = "N"
         SP_DataBitStop = "2"
