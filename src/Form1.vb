@@ -40,7 +40,7 @@ Public Class Form1
                 Try
                     SP_PortCom = portName
                     SetSerialPort1(SP_PortCom, SP_BaudRate, SP_DataBits, SP_Parity, SP_DataBitStop, SP_Handshake)
-                    SetStatusCOM(SP_PortCom & " SEARCH")
+                    SetStatusCOM(SP_PortCom & " " & SERIALPORT_SEARCH)
                     Me.Refresh()
                     If Not ProLine_Interface.IsOpen Then
                         ProLine_Interface.Open()
@@ -51,7 +51,7 @@ Public Class Form1
                     ReadLinesWithTimeout(2000, 12)
                     If VerifyDeviceInformation(portName) Then
                         portFound = portName
-                        SetStatusCOM(portFound & " OPEN")
+                        SetStatusCOM(portFound & " " & SERIALPORT_OPEN)
                         Me.Refresh()
                         Dim minVersion As String = RicercaFileFirmware()
                         If minVersion <> "" Then
@@ -74,7 +74,7 @@ Public Class Form1
                         End If
                         Exit For
                     End If
-                    SetStatusCOM(portName & " SEARCH")
+                    SetStatusCOM(portName & " " & SERIALPORT_SEARCH)
                     Me.Refresh()
                 Catch ex As Exception
                     If portFound <> "" Then
@@ -86,7 +86,7 @@ Public Class Form1
         Else
             Try
                 SetSerialPort1(SP_PortCom, SP_BaudRate, SP_DataBits, SP_Parity, SP_DataBitStop, SP_Handshake)
-                SetStatusCOM(SP_PortCom & " SEARCH")
+                SetStatusCOM(SP_PortCom & " " & SERIALPORT_SEARCH)
                 Me.Refresh()
                 If Not ProLine_Interface.IsOpen Then
                     ProLine_Interface.Open()
@@ -97,7 +97,7 @@ Public Class Form1
                 ReadLinesWithTimeout(2000, 12)
                 If VerifyDeviceInformation(SP_PortCom) Then
                     portFound = SP_PortCom
-                    SetStatusCOM(portFound & " OPEN")
+                    SetStatusCOM(portFound & " " & SERIALPORT_OPEN)
                     Me.Refresh()
                     Dim minVersion As String = RicercaFileFirmware()
                     If minVersion <> "" Then
@@ -119,14 +119,14 @@ Public Class Form1
                         End If
                     End If
                 Else
-                    SetStatusCOM(SP_PortCom & " SEARCH")
+                    SetStatusCOM(SP_PortCom & " " & SERIALPORT_SEARCH)
                     Me.Refresh()
                 End If
             Catch ex As Exception
                 If ProLine_Interface.IsOpen Then
                     ProLine_Interface.Close()
                 End If
-                SetStatusCOM(portFound & " CLOSE")
+                SetStatusCOM(portFound & " " & SERIALPORT_CLOSE)
                 Return False
             End Try
         End If
@@ -134,7 +134,7 @@ Public Class Form1
             If ProLine_Interface.IsOpen Then
                 ProLine_Interface.Close()
             End If
-            SetStatusCOM(portFound & " CLOSE")
+            SetStatusCOM(portFound & " " & SERIALPORT_CLOSE)
             result = False
         Else
             If ProLine_Interface.IsOpen Then
