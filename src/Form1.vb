@@ -851,9 +851,9 @@ Public Class Form1
                 Dim lines As String() = fileContent.Split(vbCr)
                 For i As Integer = 0 To lines.Length - 1
                     If lines(i).Contains(Variabili.Dispositivo_Type) Then
-                        Dim file2 As String() = lines(i).Split(";")
-                        If file2.Length = 2 Then
-                            Return String.Format("{0}", file2(1).Trim)
+                        Dim fields As String() = lines(i).Split(";")
+                        If fields.Length = 2 Then
+                            Return fields(1).Trim
                         End If
                     End If
                 Next
@@ -1187,37 +1187,37 @@ Public Class Form1
             Directory.CreateDirectory(Variabili.DirectoryDownload)
             'cerco se esiste almeno un file nella directory
         End If
-        Dim localFIle As String = "firmware_000101000000.zip"
+        Dim localFile As String = "firmware_000101000000.zip"
         If VerificoPresenzaFileZipLocale(Variabili.DirectoryDownload) Then
-            localFIle = RestituiscoFileZipLocalePiuRecente(Variabili.DirectoryDownload)
+            localFile = RestituiscoFileZipLocalePiuRecente(Variabili.DirectoryDownload)
         End If
-        If localFIle = "" Then localFIle = "firmware_000101000000.zip"
+        If localFile = "" Then localFile = "firmware_000101000000.zip"
         'file Server HTTPS
-        Dim result2 As String
+        Dim serverListing As String
         Try
             Using webClient As New System.Net.WebClient
-                result2 = webClient.DownloadString(Variabili.URL_HTTPS)
+                serverListing = webClient.DownloadString(Variabili.URL_HTTPS)
             End Using
         Catch
             MessageBox.Show(StringaTesto(94), NOME_DELTALOG, MessageBoxButtons.OK, MessageBoxIcon.Error) 'errore nel download della lista dei file
             Return
         End Try
-        Dim lines As String() = result2.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-        Dim FIleList As List(Of String)
-        FIleList = New List(Of String)
+        Dim lines As String() = serverListing.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim fileList As List(Of String)
+        fileList = New List(Of String)
         For i As Integer = 0 To lines.Length - 1
             If lines(i).ToLowerInvariant.Contains("firmware_") And lines(i).EndsWith(".zip") Then
                 'trovato file aggiungo il file alla lista
-                FIleList.Add(lines(i).Trim)
+                fileList.Add(lines(i).Trim)
             End If
         Next
         Dim remoteFile As String = "firmware_000101000000.zip"
-        If (FIleList.Count > 0) Then
+        If (fileList.Count > 0) Then
             'ci sono file zip nel server
-            remoteFile = TrovoFilePiuRecenteDellaLista(FIleList)
+            remoteFile = TrovoFilePiuRecenteDellaLista(fileList)
         End If
         If remoteFile = "" Then remoteFile = "firmware_000101000000.zip"
-        If ConfrontoDateRemotoVsLocal(remoteFile, localFIle) Then
+        If ConfrontoDateRemotoVsLocal(remoteFile, localFile) Then
             'devo scaricare il file remoto .zip nella directory locale
             'DirectoryDownload
             Try
