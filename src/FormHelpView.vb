@@ -16,8 +16,8 @@ Public Class FormHelpView
             Me.ClientSize = New System.Drawing.Size(1024, 800)
 
             Dim percorso As String
-            ' For example, when Language is "it" the path is the application folder followed by
-            ' \Help\it\Home.htm.
+            ' For example, when Language is "ITA" the path is the application folder followed by
+            ' \Help\ITA\Home.htm.
             percorso = String.Format("{0}{1}Help{2}{3}{4}Home.htm", My.Application.Info.DirectoryPath, Path.DirectorySeparatorChar, Path.DirectorySeparatorChar, Language, Path.DirectorySeparatorChar)
             webBrowser1.Url = New Uri(percorso, UriKind.Absolute)
             ' The browser stays hidden until DocumentCompleted, so a half-loaded page is never
