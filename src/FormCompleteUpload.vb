@@ -48,7 +48,7 @@ Public Class FormCompleteUpload
     ''' <summary>
     ''' detach USB device
     ''' </summary>
-    Private Sub DeTachUSB()
+    Private Sub DetachUSB()
         Try
             Dim myProcessStartInfo As New ProcessStartInfo
             myProcessStartInfo.FileName = String.Format("{0}{1}STM32_Programmer_CLI.exe", directory_Path, Path.DirectorySeparatorChar)
@@ -78,7 +78,7 @@ Public Class FormCompleteUpload
     ''' <param name="e"></param>
     Private Sub Bt_Continue_Click(sender As Object, e As EventArgs) Handles Bt_Continue.Click
         Cursor = Cursors.WaitCursor
-        DeTachUSB()
+        DetachUSB()
         System.Threading.Thread.Sleep(1000)
         Cursor = Cursors.Default
     End Sub
@@ -100,7 +100,7 @@ Public Class FormCompleteUpload
     ''' <param name="e"></param>
     Private Sub FormCompleteUpload_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Shown fires once, so the first restart runs by itself. Continue repeats it on demand.
-        DeTachUSB()
+        DetachUSB()
     End Sub
 
 End Class
